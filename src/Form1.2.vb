@@ -26,7 +26,7 @@ Partial Public Class Form1
 
     End Function
 
-    Private Function WorldDistance(ByVal vec1 As SlimDX.Vector3, ByVal vec2 As SlimDX.Vector3) As Single
+    Friend Function WorldDistance(ByVal vec1 As SlimDX.Vector3, ByVal vec2 As SlimDX.Vector3) As Single
 
         Dim diff = SlimDX.Vector3.Subtract(vec1, vec2)
         ' This is the Euclidean length of vec1 - vec2. For (1,2,2) and (0,0,0) it is 3.
@@ -126,11 +126,11 @@ L1:
         ' defaults are built from the parent of the program folder.
         netzwerk_path = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\net3ds.ini"
 
-        ' Walks back from the character before the trailing backslash to the previous one.
+        ' Walks back from the character before the trailing separator to the previous one.
         ' "C:\App\bin\" gives i = 7 and path1 = "C:\App", so the default folders are siblings of
         ' the program folder.
         For i = Len(path1) - 1 To 1 Step -1
-            If Mid(path1, i, 1) = "\" Then Exit For
+            If Mid(path1, i, 1) = Path.DirectorySeparatorChar Then Exit For
         Next
         path1 = Mid(path1, 1, i - 1)
         datum_inhalt = Dir(netzwerk_path)
@@ -347,24 +347,24 @@ L20:
 
     End Sub
 
-    Private Sub RibbonButton12_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonButton12_Click(sender As Object, e As EventArgs) Handles RibbonButton12.Click
         step2stl_umwandeln = 0
         import.Show()
     End Sub
 
-    Private Sub RibbonButton14_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonButton14_Click(sender As Object, e As EventArgs) Handles RibbonButton14.Click
         sichern_.sichern()
         Render()
     End Sub
 
-    Private Sub RibbonButton5_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonButton5_Click(sender As Object, e As EventArgs) Handles RibbonButton5.Click
         ' Settings are saved before End stops the program at once.
         netzwerk_sichern()
         Application.Exit()
         End
     End Sub
 
-    Private Sub RibbonCheckbox3_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonCheckbox3_Click(sender As Object, e As EventArgs) Handles RibbonCheckBox3.Click
         ' Boxes 3, 4 and 5 act as one choice. Clicking a checked box leaves it checked. Clicking
         ' an unchecked one checks it and clears the other two.
         If RibbonCheckBox3.Checked = False Then
@@ -375,7 +375,7 @@ L20:
         Render2()
     End Sub
 
-    Private Sub RibbonCheckbox4_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonCheckbox4_Click(sender As Object, e As EventArgs) Handles RibbonCheckBox4.Click
         If RibbonCheckBox4.Checked = False Then
             RibbonCheckBox4.Checked = True
             RibbonCheckBox3.Checked = False
@@ -384,18 +384,18 @@ L20:
         Render2()
     End Sub
 
-    Private Sub Ribbonbutton25_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonbutton25_Click(sender As Object, e As EventArgs) Handles RibbonButton25.Click
         RibbonCheckBox9.Checked = False
         baugruppen_modus_aktivieren()
         eg.Show()
     End Sub
 
-    Private Sub Ribbonbutton24_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonbutton24_Click(sender As Object, e As EventArgs) Handles RibbonButton24.Click
         RibbonCheckBox8.Checked = False
         knoten_modus_aktivieren()
     End Sub
 
-    Private Sub RibbonCheckbox8_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonCheckbox8_Click(sender As Object, e As EventArgs) Handles RibbonCheckBox8.Click
         knoten_modus_aktivieren()
     End Sub
 
@@ -423,7 +423,7 @@ L20:
     End Sub
 
 
-    Private Sub RibbonCheckbox9_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonCheckbox9_Click(sender As Object, e As EventArgs) Handles RibbonCheckBox9.Click
         baugruppen_modus_aktivieren()
     End Sub
     Public Sub baugruppen_modus_aktivieren_alt()
@@ -540,7 +540,7 @@ L20:
 
     End Sub
 
-    Private Sub RibbonCheckbox7_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonCheckbox7_Click(sender As Object, e As EventArgs) Handles RibbonCheckBox7.Click
         ' Same on/off rule as node mode, with flaechen_modus as the active flag.
         If RibbonCheckBox7.Checked = False Then
             RibbonCheckBox7.Checked = True
@@ -562,7 +562,7 @@ L20:
         Render2()
     End Sub
 
-    Private Sub RibbonCheckbox5_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonCheckbox5_Click(sender As Object, e As EventArgs) Handles RibbonCheckBox5.Click
         If RibbonCheckBox5.Checked = False Then
             RibbonCheckBox5.Checked = True
             RibbonCheckBox3.Checked = False
@@ -571,7 +571,7 @@ L20:
         Render2()
     End Sub
 
-    Private Sub RibbonCheckbox6_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonCheckbox6_Click(sender As Object, e As EventArgs) Handles RibbonCheckBox6.Click
         If RibbonCheckBox6.Checked = False Then
             RibbonCheckBox6.Checked = True
         Else
@@ -580,12 +580,12 @@ L20:
         Render2()
     End Sub
 
-    Private Sub RibbonButton18_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonButton18_Click(sender As Object, e As EventArgs) Handles RibbonButton18.Click
         pfade.Show()
         Render()
     End Sub
 
-    Private Sub RibbonButton8_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonButton8_Click(sender As Object, e As EventArgs) Handles RibbonButton8.Click
         sichern_.export_sichern()
         Render()
     End Sub
@@ -596,7 +596,7 @@ L20:
         If datei_name <> "" Then sichern_.einladen()
     End Sub
 
-    Private Sub Ribbonlabel2_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonlabel2_Click(sender As Object, e As EventArgs) Handles RibbonLabel2.Click
         eg.Close()
         score.Show()
         score.player_start()
@@ -622,44 +622,44 @@ L20:
         If datei_name <> "" Then sichern_.einladen()
     End Sub
 
-    Private Sub Ribbonlabel4_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonlabel4_Click(sender As Object, e As EventArgs) Handles RibbonLabel4.Click
         beleuchtungs_staerke = 0
         beleuchtung_ausschalten()
         Render2()
     End Sub
 
-    Private Sub Ribbonlabel10_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonlabel10_Click(sender As Object, e As EventArgs) Handles RibbonLabel10.Click
         beleuchtungs_staerke = 10
         beleuchtung_ausschalten()
 
     End Sub
 
-    Private Sub Ribbonlabel11_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonlabel11_Click(sender As Object, e As EventArgs) Handles RibbonLabel11.Click
         beleuchtungs_staerke = 20
         beleuchtung_ausschalten()
     End Sub
 
-    Private Sub Ribbonlabel15_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonlabel15_Click(sender As Object, e As EventArgs) Handles RibbonLabel15.Click
         beleuchtungs_staerke = 30
         beleuchtung_ausschalten()
     End Sub
 
-    Private Sub Ribbonlabel16_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonlabel16_Click(sender As Object, e As EventArgs) Handles RibbonLabel16.Click
         beleuchtungs_staerke = 40
         beleuchtung_ausschalten()
     End Sub
 
-    Private Sub Ribbonlabel17_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonlabel17_Click(sender As Object, e As EventArgs) Handles RibbonLabel17.Click
         beleuchtungs_staerke = 50
         beleuchtung_ausschalten()
     End Sub
 
-    Private Sub Ribbonlabel18_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonlabel18_Click(sender As Object, e As EventArgs) Handles RibbonLabel18.Click
         beleuchtungs_staerke = 60
         beleuchtung_ausschalten()
     End Sub
 
-    Private Sub Ribbonlabel34_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonlabel34_Click(sender As Object, e As EventArgs) Handles RibbonLabel34.Click
         beleuchtungs_staerke = 70
         beleuchtung_ausschalten()
     End Sub

@@ -331,7 +331,7 @@ Partial Public Class Form1
 
         Render2()
     End Sub
-    Private Sub RibbonLabel14_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel14_Click(sender As Object, e As EventArgs) Handles RibbonLabel14.Click
         data1(1, 1) = 0
         vorige_ansicht_wiederherstellen()
 
@@ -339,16 +339,16 @@ Partial Public Class Form1
         MsgBox("Now the actual View can be saved!")
     End Sub
 
-    Private Sub Ribbonbutton4_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonbutton4_Click(sender As Object, e As EventArgs) Handles RibbonButton4.Click
         data1(1, 1) = 0
         vorige_ansicht_wiederherstellen()
     End Sub
 
-    Private Sub Ribbonbutton15_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonbutton15_Click(sender As Object, e As EventArgs) Handles RibbonButton15.Click
         PingPongDart.zoomen.Show()
     End Sub
 
-    Private Sub Ribbonbutton22_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonbutton22_Click(sender As Object, e As EventArgs) Handles RibbonButton22.Click
         PingPongDart.Farben.Show()
         Render2()
     End Sub
@@ -384,14 +384,14 @@ Partial Public Class Form1
         hauptansicht_sichern()
 
     End Sub
-    Private Sub RibbonLabel13_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel13_Click(sender As Object, e As EventArgs) Handles RibbonLabel13.Click
 
 
         gesamtansicht_view()
 
     End Sub
 
-    Private Sub Ribbonbutton23_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonbutton23_Click(sender As Object, e As EventArgs) Handles RibbonButton23.Click
         hauptansicht_wiederherstellen()
 
     End Sub
@@ -460,62 +460,62 @@ Partial Public Class Form1
         Render2()
 
     End Sub
-    Private Sub RibbonLabel21_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel21_Click(sender As Object, e As EventArgs) Handles RibbonLabel21.Click
         data1(1, 1) = 3
         ansicht_einstellen()
     End Sub
 
-    Private Sub RibbonLabel22_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel22_Click(sender As Object, e As EventArgs) Handles RibbonLabel22.Click
         data1(1, 1) = 4
         ansicht_einstellen()
     End Sub
 
-    Private Sub RibbonLabel23_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel23_Click(sender As Object, e As EventArgs) Handles RibbonLabel23.Click
         data1(1, 1) = 5
         ansicht_einstellen()
     End Sub
 
-    Private Sub RibbonLabel24_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel24_Click(sender As Object, e As EventArgs) Handles RibbonLabel24.Click
         data1(1, 1) = 6
         ansicht_einstellen()
     End Sub
 
-    Private Sub RibbonLabel25_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel25_Click(sender As Object, e As EventArgs) Handles RibbonLabel25.Click
         data1(1, 1) = 7
         ansicht_einstellen()
     End Sub
 
-    Private Sub RibbonLabel26_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel26_Click(sender As Object, e As EventArgs) Handles RibbonLabel26.Click
         data1(1, 1) = 8
         ansicht_einstellen()
     End Sub
 
-    Private Sub RibbonLabel27_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel27_Click(sender As Object, e As EventArgs) Handles RibbonLabel27.Click
         data1(1, 1) = 9
         ansicht_einstellen()
     End Sub
 
-    Private Sub RibbonLabel28_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel28_Click(sender As Object, e As EventArgs) Handles RibbonLabel28.Click
         data1(1, 1) = 10
         ansicht_einstellen()
     End Sub
 
-    Private Sub RibbonLabel29_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel29_Click(sender As Object, e As EventArgs) Handles RibbonLabel29.Click
         data1(1, 1) = 11
         ansicht_einstellen()
     End Sub
 
-    Private Sub RibbonLabel30_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel30_Click(sender As Object, e As EventArgs) Handles RibbonLabel30.Click
         data1(1, 1) = 12
         ansicht_einstellen()
     End Sub
 
-    Private Sub RibbonLabel31_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel31_Click(sender As Object, e As EventArgs) Handles RibbonLabel31.Click
         _Scene.RightHanded = True
         Render2()
     End Sub
 
-    Private Sub RibbonLabel32_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel32_Click(sender As Object, e As EventArgs) Handles RibbonLabel32.Click
         _Scene.RightHanded = False
         Render2()
     End Sub
@@ -525,7 +525,7 @@ Partial Public Class Form1
 
         ' The device is disposed before the process ends, because End stops the program straight
         ' away without further cleanup.
-        CType(_DX11Device, IsDisposable).Dispose()
+        CType(_DX11Device, IDisposable).Dispose()
 
         Application.Exit()
         End
@@ -533,44 +533,44 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Ribbonbutton9_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonbutton9_Click(sender As Object, e As EventArgs) Handles RibbonButton9.Click
         itim = -10
         Form2.Show()
     End Sub
 
-    Private Sub Ribbonlabel19_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonlabel19_Click(sender As Object, e As EventArgs) Handles RibbonLabel19.Click
         dbCOOR.Show()
         Render()
     End Sub
 
-    Private Sub Ribbonlabel36_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonlabel36_Click(sender As Object, e As EventArgs) Handles RibbonLabel36.Click
         dbekn.Show()
         Render()
     End Sub
 
-    Private Sub Ribbonlabel20_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonlabel20_Click(sender As Object, e As EventArgs) Handles RibbonLabel20.Click
         faktor.Show()
         Render()
     End Sub
 
-    Private Sub Ribbonbutton13_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonbutton13_Click(sender As Object, e As EventArgs) Handles RibbonButton13.Click
         eg.Show()
     End Sub
 
-    Private Sub Ribbonbutton6_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonbutton6_Click(sender As Object, e As EventArgs) Handles RibbonButton6.Click
         step2stl_umwandeln = 2
         import.Show()
     End Sub
 
-    Private Sub RibbonLabel37_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel37_Click(sender As Object, e As EventArgs) Handles RibbonLabel37.Click
         modell_infos.Show()
     End Sub
 
-    Private Sub RibbonLabel65_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel65_Click(sender As Object, e As EventArgs) Handles RibbonLabel65.Click
 
     End Sub
 
-    Private Sub Ribbonbutton21_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbonbutton21_Click(sender As Object, e As EventArgs) Handles RibbonButton21.Click
         ' Turns on vertex picking with measuring and turns the other pick modes off, so MouseInput
         ' takes the vertex branch.
         knoten_modus = 1
@@ -600,16 +600,16 @@ Partial Public Class Form1
         Render2()
 
     End Sub
-    Private Sub RibbonLabel75_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel75_Click(sender As Object, e As EventArgs) Handles RibbonLabel75.Click
         original_einstellen()
     End Sub
 
-    Private Sub RibbonLabel76_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel76_Click(sender As Object, e As EventArgs) Handles RibbonLabel76.Click
 
         animation_drehen.starten_drehpunkte_undteilbewegungen_berechnen()
     End Sub
 
-    Private Sub RibbonLabel77_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel77_Click(sender As Object, e As EventArgs) Handles RibbonLabel77.Click
 
         animation_controller.Show()
     End Sub
@@ -618,15 +618,15 @@ Partial Public Class Form1
         Timer5.Enabled = False
     End Sub
 
-    Private Sub RibbonLabel12_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel12_Click(sender As Object, e As EventArgs) Handles RibbonLabel12.Click
         animation_drehen.Show()
     End Sub
 
-    Private Sub RibbonLabel73_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel73_Click(sender As Object, e As EventArgs) Handles RibbonLabel73.Click
         animation_controller.animation_einladen()
     End Sub
 
-    Private Sub RibbonLabel74_Click(sender As Object, e As EventArgs)
+    Private Sub RibbonLabel74_Click(sender As Object, e As EventArgs) Handles RibbonLabel74.Click
         animation_controller.animation_sichern()
     End Sub
 
@@ -656,7 +656,7 @@ Partial Public Class Form1
         Form4.Show()
     End Sub
 
-    Private Sub RenderPanel_Click(sender As Object, e As MouseEventArgs)
+    Private Sub RenderPanel_Click(sender As Object, e As MouseEventArgs) Handles RenderPanel.MouseClick
 
         ' Each click flips the space state and swaps which radar label is highlighted. wert
         ' becomes 1 for the left button and 2 for any other button.
@@ -693,7 +693,7 @@ Partial Public Class Form1
 
         pfeil_verschieben()
     End Sub
-    Private Sub Form1_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub Form1_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
 
         ' Keys do nothing at all while neck is above zero.
         If neck > 0 Then

@@ -104,7 +104,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub RenderPanel_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub RenderPanel_MouseDown(sender As Object, e As MouseEventArgs) Handles RenderPanel.MouseDown
 
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             faktor_move = 1
@@ -112,7 +112,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub RenderPanel_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub RenderPanel_MouseUp(sender As Object, e As MouseEventArgs) Handles RenderPanel.MouseUp
 
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             faktor_move = 0
@@ -228,7 +228,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub RenderPanel_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub RenderPanel_MouseMove(sender As Object, e As MouseEventArgs) Handles RenderPanel.MouseMove
 
         Dim g1 As System.Drawing.Graphics = radar.CreateGraphics
 
@@ -312,7 +312,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Timer5_Tick_1(sender As Object, e As EventArgs)
+    Private Sub Timer5_Tick_1(sender As Object, e As EventArgs) Handles Timer5.Tick
 
         ' The interval is re-read every tick, so a new speed_trackbar value applies from the next
         ' tick.
@@ -687,7 +687,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub RenderPanel_MouseWheel(sender As Object, e As MouseEventArgs)
+    Private Sub RenderPanel_MouseWheel(sender As Object, e As MouseEventArgs) Handles RenderPanel.MouseWheel
 
         ' Turning the wheel cancels a drag in progress.
         faktor_move = 0
@@ -829,7 +829,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub PictureBox1_Click(sender As Object, e As EventArgs)
+    Friend Sub PictureBox1_Click(sender As Object, e As EventArgs)
 
         ' This starts a game at throw 1 with groups 1..30 and 174 set to -1 before the timer runs.
         Top = 40
@@ -859,7 +859,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Form1_Closed(sender As Object, e As EventArgs)
+    Private Sub Form1_Closed(sender As Object, e As EventArgs) Handles Me.Closed
 
         ' The network is saved before exit. End then stops the process at once.
         netzwerk_sichern()

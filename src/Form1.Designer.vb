@@ -111,7 +111,7 @@ Partial Class Form1
         Me.RenderPanel = New System.Windows.Forms.Panel()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.RibbonLabel1 = New System.Windows.Forms.RibbonLabel()
-        Me.a = New System.Windows.Forms.RibbonOrbMenuItem()
+        Me.OrbMenuItemA = New System.Windows.Forms.RibbonOrbMenuItem()
         Me.Label11 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.Label8 = New System.Windows.Forms.Label()
@@ -685,11 +685,11 @@ Partial Class Form1
         '
         'a
         '
-        Me.a.DropDownArrowDirection = System.Windows.Forms.RibbonArrowDirection.Left
-        Me.a.DropDownItems.Add(Me.RibbonLabel1)
-        Me.a.Image = CType(resources.GetObject("a.Image"), System.Drawing.Image)
-        Me.a.SmallImage = CType(resources.GetObject("a.SmallImage"), System.Drawing.Image)
-        Me.a.Text = "RibbonOrbMenuItem1"
+        Me.OrbMenuItemA.DropDownArrowDirection = System.Windows.Forms.RibbonArrowDirection.Left
+        Me.OrbMenuItemA.DropDownItems.Add(Me.RibbonLabel1)
+        Me.OrbMenuItemA.Image = CType(resources.GetObject("a.Image"), System.Drawing.Image)
+        Me.OrbMenuItemA.SmallImage = CType(resources.GetObject("a.SmallImage"), System.Drawing.Image)
+        Me.OrbMenuItemA.Text = "RibbonOrbMenuItem1"
         '
         'Label11
         '

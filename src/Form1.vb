@@ -185,3 +185,18 @@ Partial Public Class Form1
     Friend WithEvents Label6 As Label
 
 End Class
+
+Partial Public Class Form1
+
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        KeyPreview = True
+        color_einlesen()
+        netzwerk_einladen()
+        _DX11Device = New DX11Engine.DX11Device(RenderPanel)
+        _Scene = New DX11Engine.Scene5(_DX11Device)
+        _MouseProvider = New DX11Engine.MouseProvider(RenderPanel)
+        AddHandler _MouseProvider.MouseAction, AddressOf MouseInput
+        Render()
+    End Sub
+
+End Class
