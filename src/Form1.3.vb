@@ -695,8 +695,8 @@ Partial Public Class Form1
     End Sub
     Private Sub Form1_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
 
-        ' Keys do nothing at all while neck is above zero.
-        If neck > 0 Then
+        ' Keys do nothing at all while no model is loaded (neck is zero).
+        If neck = 0 Then
             Exit Sub
         End If
 

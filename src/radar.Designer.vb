@@ -79,13 +79,14 @@ Partial Class radar
         Me.Button2.Location = New System.Drawing.Point(300, 180)
         Me.Button2.Size = New System.Drawing.Size(80, 24)
         Me.Button2.Text = "OFF"
+        Me.Button2.BackColor = System.Drawing.SystemColors.Control
         Me.Button2.Name = "Button2"
         '
         'Button3
         '
         Me.Button3.Location = New System.Drawing.Point(300, 208)
         Me.Button3.Size = New System.Drawing.Size(80, 24)
-        Me.Button3.Text = ""
+        Me.Button3.BackColor = System.Drawing.SystemColors.Control
         Me.Button3.Name = "Button3"
         '
         'radar

@@ -88,15 +88,28 @@ Namespace System.Windows.Forms
     End Class
 
     Public Class RibbonPanel
-        Friend ReadOnly Box As New GroupBox With {.AutoSize = True, .Height = 70}
-        Private ReadOnly _flow As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoSize = True,
-            .FlowDirection = FlowDirection.TopDown, .MaximumSize = New Size(0, 54)}
+        Friend ReadOnly Box As New GroupBox With {.Height = 76}
+        Private ReadOnly _flow As New Spalten With {.Dock = DockStyle.Fill, .FlowDirection = FlowDirection.TopDown}
         Public ReadOnly Property Items As RibbonCollection(Of RibbonItem)
 
         Public Sub New()
             Box.Controls.Add(_flow)
             Items = New RibbonCollection(Of RibbonItem)(Sub(i) _flow.Controls.Add(i.View))
         End Sub
+
+        ''' <summary>Items in columns; the box takes the columns' width.</summary>
+        Private Class Spalten
+            Inherits FlowLayoutPanel
+
+            Protected Overrides Sub OnLayout(e As LayoutEventArgs)
+                MyBase.OnLayout(e)
+                Dim rechts = 0
+                For Each c As Control In Controls
+                    rechts = Math.Max(rechts, c.Right + c.Margin.Right)
+                Next
+                If Parent IsNot Nothing AndAlso Parent.Width <> rechts + 12 Then Parent.Width = rechts + 12
+            End Sub
+        End Class
 
         Public Property Text As String
             Get

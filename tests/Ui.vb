@@ -1,0 +1,82 @@
+Imports System.Threading
+
+''' <summary>
+''' Runs the tests on one UI thread, as the program runs: the forms' default instances belong to it.
+''' Message boxes that the program shows are closed there, their texts kept in Messages.
+''' </summary>
+Public Module Ui
+    Public ReadOnly Messages As New List(Of String)
+    Private _host As Form
+    Private ReadOnly _ready As New ManualResetEvent(False)
+
+    Public ReadOnly Property F As Form1
+        Get
+            Return Global.PingPongDart.My.MyProject.Forms.Form1
+        End Get
+    End Property
+
+    Public Sub Run(action As Action)
+        SyncLock Messages
+            If _host Is Nothing Then
+                Dim t As New Thread(AddressOf Loop_)
+                t.SetApartmentState(ApartmentState.STA)
+                t.IsBackground = True
+                t.Start()
+                _ready.WaitOne()
+            End If
+        End SyncLock
+        Dim fehler As Exception = Nothing
+        _host.Invoke(Sub()
+                         Try
+                             Messages.Clear()
+                             If Not F.Visible Then F.Show()
+                             action()
+                         Catch ex As Exception
+                             fehler = ex
+                         End Try
+                     End Sub)
+        If fehler IsNot Nothing Then Throw New Exception(fehler.Message, fehler)
+    End Sub
+
+    Private Sub Loop_()
+        _host = New Form With {.ShowInTaskbar = False}
+        Dim closer As New System.Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+        AddHandler closer.Tick, AddressOf CloseMessageBoxes
+        AddHandler _host.Load, Sub() _ready.Set()
+        _host.Opacity = 0
+        Application.Run(_host)
+    End Sub
+
+    Private Sub CloseMessageBoxes(sender As Object, e As EventArgs)
+        For Each box In Application.OpenForms.Cast(Of Form).ToList()
+            If box.GetType().Name <> "MessageBoxForm" Then Continue For
+            Dim text = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Messages.Add(CStr(text?.GetValue(box)))
+            box.Close()
+        Next
+    End Sub
+
+    ''' <summary>Lets the UI thread handle what waits, for the given time.</summary>
+    Public Sub Pump(milliseconds As Integer)
+        Dim ende = Date.Now.AddMilliseconds(milliseconds)
+        Do
+            Application.DoEvents()
+            Thread.Sleep(5)
+        Loop While Date.Now < ende
+    End Sub
+
+    ''' <summary>Writes a model file and loads it as File > Load does.</summary>
+    Public Sub LoadModel(text As String)
+        Dim name = IO.Path.Combine(IO.Path.GetTempPath(), "pptest" & Guid.NewGuid().ToString("N") & ".mup")
+        IO.File.WriteAllText(name, text)
+        datei_name = name
+        sichern_.einladen()
+    End Sub
+
+    ''' <summary>Two triangles of parts 1 and 2 facing the main view, the second nearer.</summary>
+    Public Const TwoParts As String =
+        "NODES 6" & vbLf & "1 -10 0 -10" & vbLf & "2 10 0 -10" & vbLf & "3 0 0 10" & vbLf &
+        "4 -10 5 -10" & vbLf & "5 10 5 -10" & vbLf & "6 0 5 10" & vbLf &
+        "TRIANGLES 2" & vbLf & "1 2 3 1 1" & vbLf & "4 5 6 2 2" & vbLf &
+        "PARTS 2" & vbLf & "0 0 0 0 0 255 255 0 0" & vbLf & "0 0 0 0 0 65280 0 255 0"
+End Module
