@@ -5,6 +5,7 @@ Public Class StartTests
         Ui.Run(Sub()
                    Assert.Equal(4, F.Ribbon2.Tabs.Count)
                    Assert.Equal("File", F.Ribbon2.Tabs(0).Text)
+                   F.RibbonCheckBox7.Checked = False
                    F.RibbonCheckBox7.PerformClick()
                    Assert.Equal("Triangle-Modus eingeschaltet", F.ToolStripStatusLabel1.Text)
                    Assert.True(F.RibbonCheckBox7.Checked)

@@ -1,17 +1,26 @@
 Imports System.Threading
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Runs the tests on one UI thread, as the program runs: the forms' default instances belong to it.
 ''' Message boxes that the program shows are closed there, their texts kept in Messages.
 ''' </summary>
-Public Module Ui
+Friend Module Ui
     Public ReadOnly Messages As New List(Of String)
     Private _host As Form
     Private ReadOnly _ready As New ManualResetEvent(False)
 
+    ''' <summary>The program's default form instances, Form1 as F.</summary>
+    Public ReadOnly Property Forms As Global.PingPongDart.My.MyProject.MyForms
+        Get
+            Return Global.PingPongDart.My.MyProject.Forms
+        End Get
+    End Property
+
     Public ReadOnly Property F As Form1
         Get
-            Return Global.PingPongDart.My.MyProject.Forms.Form1
+            Return Forms.Form1
         End Get
     End Property
 
@@ -64,6 +73,24 @@ Public Module Ui
             Thread.Sleep(5)
         Loop While Date.Now < ende
     End Sub
+
+    ''' <summary>A left click on the 3D view at (x, y), as the mouse gives it.</summary>
+    Public Sub ClickPanel(x As Integer, y As Integer)
+        For Each name In {"OnMouseDown", "OnMouseUp"}
+            GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(F.RenderPanel, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+        Next
+    End Sub
+
+    ''' <summary>One tick of a timer, as its interval would give it.</summary>
+    Public Sub Tick(timer As Timer)
+        GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(timer, {EventArgs.Empty})
+    End Sub
+
+    Public Function Centre() As Point
+        Return New Point(F.RenderPanel.Width \ 2, F.RenderPanel.Height \ 2)
+    End Function
 
     ''' <summary>Writes a model file and loads it as File > Load does.</summary>
     Public Sub LoadModel(text As String)

@@ -1,0 +1,146 @@
+Public Class ViewTests
+
+    Private Const NodeInTheMiddle As String =
+        "NODES 4" & vbLf & "1 0 0 0" & vbLf & "2 10 0 0" & vbLf & "3 0 0 10" & vbLf & "4 -10 0 -10" & vbLf &
+        "TRIANGLES 2" & vbLf & "1 2 3 1 1" & vbLf & "1 3 4 1 1" & vbLf & "PARTS 1" & vbLf & "0 0 0 0 0 0 0 0 0"
+
+    Private Shared Function Pixel(p As Point) As Color
+        Return CType(F.RenderPanel.BackgroundImage, Bitmap).GetPixel(p.X, p.Y)
+    End Function
+
+    Private Shared Function BlackPixels() As Integer
+        Dim bild = CType(F.RenderPanel.BackgroundImage, Bitmap)
+        Dim n = 0
+        For x = 0 To bild.Width - 1 Step 2
+            For y = 0 To bild.Height - 1 Step 2
+                If bild.GetPixel(x, y).ToArgb() = Color.Black.ToArgb() Then n += 1
+            Next
+        Next
+        Return n
+    End Function
+
+    Private Shared Function Picture() As String
+        Return String.Join(",", Enumerable.Range(1, 9).Select(Function(k) Pixel(New Point(F.RenderPanel.Width * k \ 10, F.RenderPanel.Height * k \ 10)).ToArgb()))
+    End Function
+
+    <Fact>
+    Public Sub RenderModesHandOverTheShownPartsAndOutlinesOnlyWithMesh()
+        Ui.Run(Sub()
+                   F.RibbonCheckBox3.PerformClick()
+                   LoadModel(TwoParts)
+                   Assert.Equal(Color.FromArgb(0, 255, 0).ToArgb(), Pixel(Centre()).ToArgb())
+                   Assert.Equal(0, BlackPixels())
+                   in5(2, 4) = -1
+                   F.RibbonCheckBox4.PerformClick()
+                   Assert.Equal(Color.FromArgb(255, 0, 0).ToArgb(), Pixel(Centre()).ToArgb())
+                   Dim mitNetz = BlackPixels()
+                   Assert.True(mitNetz > 0)
+                   F.RibbonCheckBox5.PerformClick()
+                   Assert.Equal(Color.FromArgb(i1_hintergrund, i2_hintergrund, i3_hintergrund).ToArgb(), Pixel(Centre()).ToArgb())
+                   Assert.Equal(mitNetz, BlackPixels())
+                   F.RibbonCheckBox3.PerformClick()
+                   Assert.Equal(0, BlackPixels())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FindFacetTakesTheNearerTriangleAndSkipsAHiddenPart()
+        Ui.Run(Sub()
+                   LoadModel(TwoParts)
+                   Assert.Equal(2, F.FindFacet(Centre().X, Centre().Y))
+                   in5(2, 4) = -1
+                   Assert.Equal(1, F.FindFacet(Centre().X, Centre().Y))
+                   Assert.Equal(0, F.FindFacet(3, 3))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MeasureModusPicksTheNearestNode()
+        Ui.Run(Sub()
+                   LoadModel(NodeInTheMiddle)
+                   F.RibbonCheckBox8.Checked = False
+                   F.RibbonButton24.PerformClick()
+                   ClickPanel(Centre().X + 2, Centre().Y + 1)
+                   Assert.StartsWith("Node 1:", F.ToolStripStatusLabel1.Text)
+                   Assert.Equal(1, iface2)
+                   Assert.Equal(0, F.FindVertex(3, 3))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PartsWindowSwitchesPartsOnAndOff()
+        Ui.Run(Sub()
+                   LoadModel(TwoParts)
+                   F.RibbonButton13.PerformClick()
+                   Forms.eg.Button3.PerformClick()
+                   Assert.Equal({-1, -1}, {in5(1, 4), in5(2, 4)})
+                   Forms.eg.Button2.PerformClick()
+                   Assert.Equal({0, 0}, {in5(1, 4), in5(2, 4)})
+                   Forms.eg.TextBox1.Text = "2"
+                   Forms.eg.TextBox2.Text = "2"
+                   Forms.eg.Button5.PerformClick()
+                   Assert.Equal({-1, 0}, {in5(1, 4), in5(2, 4)})
+                   Forms.eg.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NewPartTakesTheTrianglesMarkedInTriangleModus()
+        Ui.Run(Sub()
+                   LoadModel(TwoParts)
+                   F.RibbonButton13.PerformClick()
+                   Forms.eg.Button1.PerformClick()
+                   F.RibbonCheckBox7.Checked = False
+                   F.RibbonCheckBox7.PerformClick()
+                   ClickPanel(Centre().X, Centre().Y)
+                   Assert.Equal("Triangle 2", F.ToolStripStatusLabel1.Text)
+                   Forms.eg2.Button1.PerformClick()
+                   Assert.Equal(3, ngrup)
+                   Assert.Equal({1, 3}, {le(1), le(2)})
+                   Assert.Equal(0, in5(3, 4))
+                   Assert.Equal(0, ibe(2))
+                   Assert.Equal(0, aktion)
+                   Assert.Equal(3, Forms.eg.ListView2.Items.Count)
+                   Forms.eg.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PresetLastViewAndMainViewRestoreTheStoredViews()
+        Ui.Run(Sub()
+                   F.RibbonCheckBox3.PerformClick()
+                   LoadModel(TwoParts)
+                   Dim haupt = Picture()
+                   F.RibbonLabel25.PerformClick()
+                   Assert.NotEqual(haupt, Picture())
+                   F.RibbonButton4.PerformClick()
+                   Assert.Equal(haupt, Picture())
+                   F.RibbonLabel21.PerformClick()
+                   Assert.NotEqual(haupt, Picture())
+                   F.RibbonButton23.PerformClick()
+                   Assert.Equal(haupt, Picture())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ZoomenMakesTheNextLeftDragTurnTheModel()
+        Ui.Run(Sub()
+                   F.RibbonCheckBox3.PerformClick()
+                   LoadModel(TwoParts)
+                   Dim vorher = Picture()
+                   F.RibbonButton15.PerformClick()
+                   Forms.zoomen.Close()
+                   Dim c = Centre()
+                   Dim maus = Sub(name As String, x As Integer)
+                                  GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                      Invoke(F.RenderPanel, {New MouseEventArgs(MouseButtons.Left, 1, x, c.Y, 0)})
+                              End Sub
+                   maus("OnMouseDown", c.X)
+                   maus("OnMouseMove", c.X + 60)
+                   maus("OnMouseUp", c.X + 60)
+                   Assert.NotEqual(vorher, Picture())
+                   Assert.Equal(0, drehen_an)
+               End Sub)
+    End Sub
+
+End Class
