@@ -556,9 +556,8 @@ Partial Public Class Form1
                 ' The ball must lie between the y of nodes 201769 and 201743 and the x of nodes
                 ' 201858 and 201803. These nodes are inside the range 201741..201994 that the
                 ' mouse handlers move, so the window follows the paddle.
-                If din8(ngrp3, p1_ngr_y) >= din8(201769, p1_ngr_y) And din8(ngrp3, p1_ngr_y) <= din8(201743, p1_ngr_y) Then
-
-                    If din8(ngrp3, p1_ngr_x) >= din8(201858, p1_ngr_x) And din8(ngrp3, p1_ngr_x) <= din8(201803, p1_ngr_x) Then
+                If din8(ngrp3, p1_ngr_y) >= din8(201769, p1_ngr_y) And din8(ngrp3, p1_ngr_y) <= din8(201743, p1_ngr_y) And
+                    din8(ngrp3, p1_ngr_x) >= din8(201858, p1_ngr_x) And din8(ngrp3, p1_ngr_x) <= din8(201803, p1_ngr_x) Then
 
                         faktor_p1 = 2
 
@@ -570,8 +569,6 @@ Partial Public Class Form1
                         p2(1, p1_ngr_x) = Math.Sin(winkeldreheny * -1 * 3.1415 / 180) * p2(1, p1_ngr_z)
 
                         My.Computer.Audio.Play("p1.wav")
-
-                    End If
 
                 Else
                     ' On a miss the throw still counts and the state falls back to 0 for the next

@@ -83,8 +83,8 @@ Friend Module Ui
     End Sub
 
     ''' <summary>One tick of a timer, as its interval would give it.</summary>
-    Public Sub Tick(timer As Timer)
-        GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+    Public Sub Tick(timer As System.Windows.Forms.Timer)
+        GetType(System.Windows.Forms.Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
             Invoke(timer, {EventArgs.Empty})
     End Sub
 
