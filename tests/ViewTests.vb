@@ -80,6 +80,11 @@ Public Class ViewTests
                    Forms.eg.TextBox2.Text = "2"
                    Forms.eg.Button5.PerformClick()
                    Assert.Equal({-1, 0}, {in5(1, 4), in5(2, 4)})
+                   Forms.eg.RadioButton3.PerformClick()
+                   Assert.Equal("Edges:  2", Forms.eg.Text)
+                   Assert.Equal({1, 2}, {in7(1, 4), in7(2, 4)})
+                   Forms.eg.RadioButton1.PerformClick()
+                   Assert.Equal("Parts:  2", Forms.eg.Text)
                    Forms.eg.Close()
                End Sub)
     End Sub
@@ -119,6 +124,20 @@ Public Class ViewTests
                    Assert.NotEqual(haupt, Picture())
                    F.RibbonButton23.PerformClick()
                    Assert.Equal(haupt, Picture())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PlusAndMinusKeysZoomWhileAModelIsLoaded()
+        Ui.Run(Sub()
+                   LoadModel(TwoParts)
+                   Dim vorher = xmaxver
+                   Dim taste = Sub(k As Keys) GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                                  Invoke(F, {New KeyEventArgs(k)})
+                   taste(Keys.Add)
+                   Assert.Equal(vorher * 0.95F, xmaxver, 3)
+                   taste(Keys.OemMinus)
+                   Assert.Equal(vorher * 0.95F * 1.05F, xmaxver, 3)
                End Sub)
     End Sub
 
