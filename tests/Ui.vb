@@ -74,12 +74,19 @@ Friend Module Ui
         Loop While Date.Now < ende
     End Sub
 
-    ''' <summary>A left click on the 3D view at (x, y), as the mouse gives it.</summary>
+    ''' <summary>Raises a control's event as Windows Forms does, through its On... method.</summary>
+    Public Sub Raise(target As Control, name As String, args As EventArgs)
+        GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {args})
+    End Sub
+
+    ''' <summary>The left button at (x, y) on the 3D view, as the mouse gives it.</summary>
+    Public Sub Mouse(name As String, x As Integer, y As Integer)
+        Raise(F.RenderPanel, name, New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+    End Sub
+
     Public Sub ClickPanel(x As Integer, y As Integer)
-        For Each name In {"OnMouseDown", "OnMouseUp"}
-            GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                Invoke(F.RenderPanel, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
-        Next
+        Mouse("OnMouseDown", x, y)
+        Mouse("OnMouseUp", x, y)
     End Sub
 
     ''' <summary>One tick of a timer, as its interval would give it.</summary>

@@ -132,11 +132,9 @@ Public Class ViewTests
         Ui.Run(Sub()
                    LoadModel(TwoParts)
                    Dim vorher = xmaxver
-                   Dim taste = Sub(k As Keys) GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                                                  Invoke(F, {New KeyEventArgs(k)})
-                   taste(Keys.Add)
+                   Raise(F, "OnKeyDown", New KeyEventArgs(Keys.Add))
                    Assert.Equal(vorher * 0.95F, xmaxver, 3)
-                   taste(Keys.OemMinus)
+                   Raise(F, "OnKeyDown", New KeyEventArgs(Keys.OemMinus))
                    Assert.Equal(vorher * 0.95F * 1.05F, xmaxver, 3)
                End Sub)
     End Sub
@@ -150,13 +148,9 @@ Public Class ViewTests
                    F.RibbonButton15.PerformClick()
                    Forms.zoomen.Close()
                    Dim c = Centre()
-                   Dim maus = Sub(name As String, x As Integer)
-                                  GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                                      Invoke(F.RenderPanel, {New MouseEventArgs(MouseButtons.Left, 1, x, c.Y, 0)})
-                              End Sub
-                   maus("OnMouseDown", c.X)
-                   maus("OnMouseMove", c.X + 60)
-                   maus("OnMouseUp", c.X + 60)
+                   Mouse("OnMouseDown", c.X, c.Y)
+                   Mouse("OnMouseMove", c.X + 60, c.Y)
+                   Mouse("OnMouseUp", c.X + 60, c.Y)
                    Assert.NotEqual(vorher, Picture())
                    Assert.Equal(0, drehen_an)
                End Sub)
