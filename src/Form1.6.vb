@@ -26,11 +26,12 @@ Partial Public Class Form1
             For j = 1 To 3
                 Dim n1 = kfl(i, j), n2 = kfl(i, j Mod 3 + 1)
                 If RibbonCheckBox4.Checked Or RibbonCheckBox5.Checked Then linie(_ModelKanten1, n1, n2, Color.Black)
+                If RibbonCheckBox6.Checked = False Then Continue For
                 Dim schluessel = CLng(Math.Min(n1, n2)) * (din8zulaessig + 1) + Math.Max(n1, n2)
                 Dim anderer As Integer
                 If Not kanten.TryGetValue(schluessel, anderer) Then
                     kanten(schluessel) = part
-                ElseIf anderer <> part And RibbonCheckBox6.Checked Then
+                ElseIf anderer <> part Then
                     linie(_ModelKanten1b, n1, n2, Color.Blue)
                 End If
             Next
