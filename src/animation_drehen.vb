@@ -5,7 +5,7 @@ Public Class animation_drehen
     Private gedreht As Single
 
     Private Sub animation_drehen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        TextBox1.Lines = Enumerable.Range(1, 15).Select(Function(iii) animations_felder(iii, aktive_animation)).ToArray()
+        TextBox1.Lines = Enumerable.Range(1, 15).Select(Function(iii) animations_felder(iii, aktive_animation)).TakeWhile(Function(f) f IsNot Nothing).ToArray()
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click

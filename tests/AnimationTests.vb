@@ -1,13 +1,13 @@
 Public Class AnimationTests
 
     ''' <summary>Two animations beside a copy of the two-part model; the second turns part 2 about
-    ''' the y axis through node 6 by 90 degrees in 3 steps, its 14th line an "N".</summary>
+    ''' the y axis through node 6 by 90 degrees in 3 steps, its 14th line an "N". The first names the model by its full path, as Save writes it.</summary>
     Private Shared Function WriteAni() As String
         Dim ordner = IO.Path.Combine(IO.Path.GetTempPath(), "pptest-ani")
         IO.Directory.CreateDirectory(ordner)
         IO.File.WriteAllText(IO.Path.Combine(ordner, "m.mup"), TwoParts)
         Dim ani = IO.Path.Combine(ordner, "m.ani")
-        IO.File.WriteAllText(ani, "m.mup" & vbLf & "2" & vbLf &
+        IO.File.WriteAllText(ani, IO.Path.Combine(ordner, "m.mup") & vbLf & "2" & vbLf &
             String.Join(vbLf, {"Eins", "1", "x", "1", "10", "1", "7", "8", "9", "10", "11", "12", "13", "14"}) & vbLf &
             String.Join(vbLf, {"Zwei", "2", "y", "6", "90", "3", "a", "b", "c", "d", "e", "f", "g", "N", "n", "o"}) & vbLf)
         Return ani
@@ -48,6 +48,20 @@ Public Class AnimationTests
                    Forms.animation_drehen.TextBox1.Lines = zeilen
                    Forms.animation_drehen.Button1.PerformClick()
                    Assert.Equal("45", animations_felder(5, 2))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SettingAndSaveKeepAnAnimationWithoutTheNLine()
+        Ui.Run(Sub()
+                   Dim ani = WriteAni()
+                   Dim vorher = IO.File.ReadAllText(ani)
+                   Forms.animation_controller.animation_einladen(ani)
+                   F.RibbonLabel12.PerformClick()
+                   Assert.Equal({"Eins", "1", "x", "1", "10", "1", "7", "8", "9", "10", "11", "12", "13", "14"}, Forms.animation_drehen.TextBox1.Lines)
+                   Forms.animation_drehen.Button1.PerformClick()
+                   F.RibbonLabel74.PerformClick()
+                   Assert.Equal(vorher, IO.File.ReadAllText(ani))
                End Sub)
     End Sub
 
