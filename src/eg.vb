@@ -177,6 +177,12 @@ abbruch:
 
     End Sub
 
+    ''' <summary>Under Mono a click on a check box raises no MouseClick: the tick reads the boxes.</summary>
+    Private Sub ListView2_ItemChecked(sender As Object, e As ItemCheckedEventArgs) Handles ListView2.ItemChecked
+        timer_auswerten = 1
+        Timer1.Enabled = True
+    End Sub
+
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         Dim von, bis As Integer
 

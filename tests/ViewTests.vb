@@ -90,6 +90,24 @@ Public Class ViewTests
     End Sub
 
     <Fact>
+    Public Sub APartsCheckBoxShowsOrHidesThePart()
+        Ui.Run(Sub()
+                   LoadModel(TwoParts)
+                   F.RibbonButton13.PerformClick()
+                   Tick(Forms.eg.Timer1)
+                   Forms.eg.ListView2.Items(1).Checked = False
+                   Tick(Forms.eg.Timer1)
+                   Assert.Equal(-1, in5(2, 4))
+                   Assert.Equal(1, F.FindFacet(Centre().X, Centre().Y))
+                   Forms.eg.ListView2.Items(1).Checked = True
+                   Tick(Forms.eg.Timer1)
+                   Assert.Equal(0, in5(2, 4))
+                   Assert.Equal(2, F.FindFacet(Centre().X, Centre().Y))
+                   Forms.eg.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub NewPartTakesTheTrianglesMarkedInTriangleModus()
         Ui.Run(Sub()
                    LoadModel(TwoParts)
