@@ -112,7 +112,7 @@ Partial Public Class Form1
 
     Public Sub knoten_modus_ausgabe()
         iface2 = _SelectedVertex
-        ToolStripStatusLabel1.Text = "Node " & iface2 & ": " & Str(din8(iface2, 1)) & Str(din8(iface2, 2)) & Str(din8(iface2, 3))
+        ToolStripStatusLabel1.Text = "Node " & iface2 & ": " & Str(din8(iface2, 1)) & " " & Str(din8(iface2, 2)) & " " & Str(din8(iface2, 3))
     End Sub
 
 End Class

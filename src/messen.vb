@@ -19,7 +19,7 @@ Public Class messen
 
     Private Function punkt_text(n As Integer) As String
         If n = 0 Then Return "-"
-        Return "Node " & n & " " & Str(din8(n, 1)) & Str(din8(n, 2)) & Str(din8(n, 3))
+        Return "Node " & n & " " & Str(din8(n, 1)) & " " & Str(din8(n, 2)) & " " & Str(din8(n, 3))
     End Function
 
     Private Sub RadioButton1_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton1.CheckedChanged

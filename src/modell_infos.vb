@@ -7,7 +7,7 @@ Public Class modell_infos
                    "Triangles: " & nfla & vbCrLf & "Parts: " & ngrup
         For k As Integer = 1 To 3
             If knoten.Count = 0 Then Exit For
-            text = text & vbCrLf & "xyz"(k - 1) & ":" & Str(knoten.Min(Function(n) din8(n, k))) & " to" & Str(knoten.Max(Function(n) din8(n, k)))
+            text = text & vbCrLf & "xyz"(k - 1) & ":" & Str(knoten.Min(Function(n) din8(n, k))) & " to " & Str(knoten.Max(Function(n) din8(n, k)))
         Next
         Label1.Text = text
     End Sub

@@ -72,7 +72,7 @@ Public Class EditTests
                    Assert.Equal({2, 4, 5, 6, 2}, Enumerable.Range(0, 5).Select(Function(k) CInt(Forms.dbekn.DataGridView1.Rows(1).Cells(k).Value)))
                    Forms.dbekn.Close()
                    F.RibbonLabel37.PerformClick()
-                   Assert.Contains("Nodes: 6" & vbCrLf & "Triangles: 2" & vbCrLf & "Parts: 2" & vbCrLf & "x:-10 to 10", Forms.modell_infos.Label1.Text)
+                   Assert.Contains("Nodes: 6" & vbCrLf & "Triangles: 2" & vbCrLf & "Parts: 2" & vbCrLf & "x:-10 to  10", Forms.modell_infos.Label1.Text)
                    Forms.modell_infos.Close()
                End Sub)
     End Sub

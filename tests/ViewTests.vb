@@ -1,7 +1,7 @@
 Public Class ViewTests
 
     Private Const NodeInTheMiddle As String =
-        "NODES 4" & vbLf & "1 0 0 0" & vbLf & "2 10 0 0" & vbLf & "3 0 0 10" & vbLf & "4 -10 0 -10" & vbLf &
+        "NODES 4" & vbLf & "1 -20 -5 -20" & vbLf & "2 -10 -5 -20" & vbLf & "3 -20 -5 -10" & vbLf & "4 -30 -5 -30" & vbLf &
         "TRIANGLES 2" & vbLf & "1 2 3 1 1" & vbLf & "1 3 4 1 1" & vbLf & "PARTS 1" & vbLf & "0 0 0 0 0 0 0 0 0"
 
     Private Shared Function Pixel(p As Point) As Color
@@ -61,7 +61,7 @@ Public Class ViewTests
                    F.RibbonCheckBox8.Checked = False
                    F.RibbonButton24.PerformClick()
                    ClickPanel(Centre().X + 2, Centre().Y + 1)
-                   Assert.StartsWith("Node 1:", F.ToolStripStatusLabel1.Text)
+                   Assert.Equal("Node 1: -20 -5 -20", F.ToolStripStatusLabel1.Text)
                    Assert.Equal(1, iface2)
                    Assert.Equal(0, F.FindVertex(3, 3))
                End Sub)
