@@ -18,7 +18,8 @@ Module sichern_
     End Function
 
     ''' <summary>Reads datei_name into the model, keeps its coordinates as the originals, and centres
-    ''' and draws it. A file that can't be read gives a message and leaves the current model.</summary>
+    ''' and draws it. A file that can't be read gives a message and leaves the current model, with
+    ''' datei_name pointed back at it.</summary>
     Public Sub einladen()
         Dim d(din8zulaessig, 3) As Single
         Dim k(in7zulaessig, 10), l(in7zulaessig), e(in7zulaessig, 4), p(in5zulaessig, 9) As Integer
@@ -57,6 +58,7 @@ Module sichern_
             Next
         Catch ex As Exception
             MsgBox("The model file can't be read: " & datei_name)
+            datei_name = meansdatei
             Exit Sub
         End Try
         din8 = d

@@ -28,6 +28,24 @@ Public Class ModelFileTests
     End Sub
 
     <Fact>
+    Public Sub SaveAfterARefusedLoadWritesTheShownModel()
+        Ui.Run(Sub()
+                   LoadModel(TwoParts)
+                   Dim gezeigt = datei_name
+                   din8(2, 1) = 7
+                   Dim falsch = IO.Path.Combine(IO.Path.GetTempPath(), "pptest-fehlt.mup")
+                   IO.File.Delete(falsch)
+                   F.RibbonButton12.PerformClick()
+                   Forms.import.TextBox1.Text = falsch
+                   Forms.import.Button1.PerformClick()
+                   Assert.Contains("can't be read", Messages.Single())
+                   F.RibbonButton14.PerformClick()
+                   Assert.False(IO.File.Exists(falsch))
+                   Assert.Contains("2 7 0 -10", IO.File.ReadAllLines(gezeigt))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub StlImportSharesEqualCornersAndLoadsThroughTheImportForm()
         Ui.Run(Sub()
                    Dim ordner = IO.Path.Combine(IO.Path.GetTempPath(), "pptest-stl")
