@@ -336,7 +336,7 @@ Partial Public Class Form1
         End If
 
         ' faktor_p1 drives the throw: 0 sets up a new throw, 1 is the ball flying toward the
-        ' paddle, 2 is the ball returning after a hit.
+        ' paddle, 2 is the ball returning after a hit, 3 a missed last throw.
         If faktor_p1 = 0 Then
 
             If iklick <= iklick_anzahl_wuerfe Then
@@ -422,17 +422,17 @@ Partial Public Class Form1
 
         End If
 
-        If faktor_p1 = 2 Then
+        If faktor_p1 >= 2 Then
 
             ' The return ends once node 201623, which moves with the ball, drops below z=42, the
-            ' start z of p1.
-            If din8(201623, p1_ngr_z) < 42 Then
-                faktor_p1 = 0
+            ' start z of p1. A missed last throw ends here at once, and its ball is not scored.
+            If din8(201623, p1_ngr_z) < 42 Or faktor_p1 = 3 Then
 
                 ' in5(175, 4) is held at -1 only while the ball position is projected and scored,
                 ' then reset to 0.
                 in5(175, 4) = -1
-                knoten_von_welt_nach_bild(201640)
+                If faktor_p1 = 2 Then knoten_von_welt_nach_bild(201640)
+                faktor_p1 = 0
 
                 score.spielstand_ermitteln()
 
@@ -572,10 +572,10 @@ Partial Public Class Form1
 
                 Else
                     ' On a miss the throw still counts and the state falls back to 0 for the next
-                    ' throw.
+                    ' throw; after the player's last throw it goes to 3, which ends the turn above.
                     faktor_p1 = 0
 
-                    iklick = iklick + 1
+                    If iklick + 1 > iklick_anzahl_wuerfe Then faktor_p1 = 3 Else iklick = iklick + 1
 
                 End If
 

@@ -49,18 +49,30 @@ Public Class GameTests
                End Sub)
     End Sub
 
+    ''' <summary>Ticks with the paddle held far from the ball until the score board's button reads text.</summary>
+    Private Shared Sub MissUntil(text As String)
+        Dim ticks = 0
+        While Forms.score.Button1.Text <> text And ticks < 200
+            Tick(F.Timer5)
+            MovePaddle(1000, 1000)
+            ticks += 1
+        End While
+        Assert.Equal(text, Forms.score.Button1.Text)
+    End Sub
+
     <Fact>
-    Public Sub AMissedThrowCountsAndScoresNothing()
+    Public Sub AGameOfMissedThrowsPassesToTheNextPlayerAndEndsWithoutPoints()
         Ui.Run(Sub()
-                   FirstThrowAt80And20()
-                   Dim ticks = 0
-                   While faktor_p1 = 1 And ticks < 40
-                       Tick(F.Timer5)
-                       ticks += 1
-                   End While
-                   Assert.Equal(0, faktor_p1)
-                   Assert.Equal(2, iklick)
+                   Forms.score.NumericUpDown1.Value = 2
+                   F.RibbonLabel2.PerformClick()
+                   Forms.score.Button1.PerformClick()
+                   MissUntil("START PLAYER 2")
                    Assert.Equal(0, spiel_stand1)
+                   Forms.score.Button1.PerformClick()
+                   MissUntil("GAME OVER")
+                   Assert.False(F.Timer5.Enabled)
+                   Assert.Equal("Game Over - No Points!", Messages.Single())
+                   Forms.score.NumericUpDown1.Value = 1
                End Sub)
     End Sub
 
