@@ -6,8 +6,9 @@ Public Class score
         anzahl_player = NumericUpDown1.Value
     End Sub
 
-    ''' <summary>Starts a new game: every score 0, player 1 at throw 1, the game's model and animation
-    ''' loaded, the arrows (parts 1-30) and part 174 hidden, the radar shown.</summary>
+    ''' <summary>Starts a new game: every score 0, player 1 at throw 1, the throws stopped until START
+    ''' PLAYER 1, the game's model and animation loaded, the arrows (parts 1-30) and part 174 hidden,
+    ''' the radar shown.</summary>
     Public Sub player_start()
         anzahl_player = NumericUpDown1.Value
         spiel_stand1 = 0
@@ -17,6 +18,7 @@ Public Class score
         actuel_player = 1
         iklick = 1
         faktor_p1 = 0
+        Form1.Timer5.Enabled = False
         Form1.dart_animation_einladen()
         For i As Integer = 1 To 30
             in5(i, 4) = -1

@@ -77,6 +77,21 @@ Public Class GameTests
     End Sub
 
     <Fact>
+    Public Sub StartGameDuringAGameWaitsForStartPlayer1()
+        Ui.Run(Sub()
+                   FirstThrowAt80And20()
+                   F.Timer5.Enabled = True
+                   F.RibbonLabel2.PerformClick()
+                   Assert.False(F.Timer5.Enabled)
+                   Assert.Equal({1, 0}, {iklick, spiel_stand1})
+                   Assert.Equal("START PLAYER 1", Forms.score.Button1.Text)
+                   Forms.score.Button1.PerformClick()
+                   Assert.True(F.Timer5.Enabled)
+                   F.Timer5.Enabled = False
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AfterTheLastThrowTheHighestScoreWinsAndATieKeepsTheLowerPlayer()
         Ui.Run(Sub()
                    FirstThrowAt80And20()
