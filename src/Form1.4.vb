@@ -425,13 +425,15 @@ Partial Public Class Form1
         If faktor_p1 >= 2 Then
 
             ' The return ends once node 201623, which moves with the ball, drops below z=42, the
-            ' start z of p1. A missed last throw ends here at once, and its ball is not scored.
+            ' start z of p1. A missed last throw ends here at once: its ball is not scored and
+            ' gets no arrow.
             If din8(201623, p1_ngr_z) < 42 Or faktor_p1 = 3 Then
 
                 ' in5(175, 4) is held at -1 only while the ball position is projected and scored,
                 ' then reset to 0.
                 in5(175, 4) = -1
-                If faktor_p1 = 2 Then knoten_von_welt_nach_bild(201640)
+                Dim zurueckgespielt As Boolean = faktor_p1 = 2
+                If zurueckgespielt Then knoten_von_welt_nach_bild(201640)
                 faktor_p1 = 0
 
                 score.spielstand_ermitteln()
@@ -480,7 +482,7 @@ Partial Public Class Form1
 
                     iklick = iklick + 1
 
-                    pfeil_verschieben()
+                    If zurueckgespielt Then pfeil_verschieben()
 
                     If actuel_player = anzahl_player + 1 Then
 

@@ -46,6 +46,7 @@ Public Class GameTests
                    Assert.Equal(4, spiel_stand1)
                    Assert.Equal(2, iklick)
                    Assert.Equal("Player 1: 4", Forms.score.Label1.Text)
+                   Assert.Equal(1, in5(1, 4))
                End Sub)
     End Sub
 
@@ -72,6 +73,7 @@ Public Class GameTests
                    MissUntil("GAME OVER")
                    Assert.False(F.Timer5.Enabled)
                    Assert.Equal("Game Over - No Points!", Messages.Single())
+                   Assert.All(Enumerable.Range(1, 15), Sub(part) Assert.Equal(-1, in5(part, 4)))
                    Forms.score.NumericUpDown1.Value = 1
                End Sub)
     End Sub
