@@ -50,12 +50,14 @@ Public Class GameTests
                End Sub)
     End Sub
 
-    ''' <summary>Ticks with the paddle held far from the ball until the score board's button reads text.</summary>
+    ''' <summary>Ticks with each throw aimed at y 0 and the paddle level with it but far beside it in x,
+    ''' until the score board's button reads text.</summary>
     Private Shared Sub MissUntil(text As String)
         Dim ticks = 0
         While Forms.score.Button1.Text <> text And ticks < 200
             Tick(F.Timer5)
-            MovePaddle(1000, 1000)
+            p2(1, 3) = 0
+            MovePaddle(1000, 0)
             ticks += 1
         End While
         Assert.Equal(text, Forms.score.Button1.Text)
