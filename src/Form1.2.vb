@@ -265,7 +265,6 @@ L1:
             Dim leer As Integer
             Dim leer2 As Integer
             Dim laenge2 As Integer
-            laenge2 = Len(meineintrag(meintrag))
             leer = 0
             For i = 1 To laenge - 1
 
@@ -277,6 +276,7 @@ L1:
             pruefwert = 0
             For i2 = 1 To meintrag
                 leer2 = 0
+                laenge2 = Len(meineintrag(i2))
                 For i = 1 To laenge2 - 1
 
                     If Mid(meineintrag(i2), i, 1) = " " Then leer2 = leer2 + 1
