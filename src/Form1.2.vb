@@ -400,11 +400,12 @@ L20:
     End Sub
 
     Public Sub knoten_modus_aktivieren()
-        ' Turning node mode on clears box 9 and sets only knoten_modus. Turning it off clears all
-        ' three mode boxes and all mode flags.
+        ' Turning node mode on clears boxes 7 and 9 and sets only knoten_modus. Turning it off
+        ' clears all three mode boxes and all mode flags.
         If RibbonCheckBox8.Checked = False Then
             RibbonCheckBox8.Checked = True
             RibbonCheckBox9.Checked = False
+            RibbonCheckBox7.Checked = False
 
             flaechen_modus = 0
             knoten_modus = 1
