@@ -131,10 +131,9 @@ Public Class eg
         On Error GoTo abbruch
         myStr = ListView2.SelectedItems(0).SubItems(0).Text
         L = Len(myStr)
-        ' Both labels are four letters plus a space, and Str puts a leading space before positive
-        ' numbers, so "Part  12" gives " 12" from position 5, which converts to 12. Renaming the
-        ' labels breaks this.
-        welche_eg = Mid$(myStr, 5, L - 4)
+        ' The rows are filled in part order, so the row's index gives the part, whatever its
+        ' label has been edited to.
+        welche_eg = ListView2.SelectedItems(0).Index + 1
         If subItemNumber = 2 Then
             Dim c As New ColorDialog
             ngr = welche_eg
@@ -148,6 +147,7 @@ Public Class eg
                 ' Column 6 holds the packed Win32 value the list reads back, for example RGB(255,
                 ' 0, 0) = 255, which FromWin32 shows as red.
                 in5(ngr, 6) = RGB(r, g, b)
+                ListView2.Items(ngr - 1).SubItems(1).BackColor = c.Color
             End If
         End If
 
