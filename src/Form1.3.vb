@@ -240,6 +240,8 @@ Partial Public Class Form1
         Dim pinsel As New Pen(pinselfarbe, 3)
 
         myGraphic1.DrawLine(pinsel, punkt1, punkt2)
+        pinsel.Dispose()
+        myGraphic1.Dispose()
 
         ' Both points are cleared after drawing, so each measurement draws one arrow and a new
         ' pair has to be picked.

@@ -239,6 +239,7 @@ Partial Public Class Form1
         ' The paddle moves only while the left button is held; see MouseDown and MouseUp.
         If faktor_move = 0 Then
 
+            g1.Dispose()
             Exit Sub
 
         End If
@@ -287,6 +288,7 @@ Partial Public Class Form1
             xdelta_vorher = (130 - wert1)
 
         End If
+        g1.Dispose()
 
 
         radar.Label6.Text = "Click on Button ON and on"
@@ -645,6 +647,7 @@ Partial Public Class Form1
         zzz_drehen(10) = x2
         zzz_drehen(11) = y1
         zzz_drehen(12) = y2
+        g1.Dispose()
 
     End Sub
 
