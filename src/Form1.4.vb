@@ -230,8 +230,6 @@ Partial Public Class Form1
 
     Private Sub RenderPanel_MouseMove(sender As Object, e As MouseEventArgs) Handles RenderPanel.MouseMove
 
-        Dim g1 As System.Drawing.Graphics = radar.CreateGraphics
-
         Dim ngroverver As Integer = 201741
         Dim ngr2 As Integer = 201994
 
@@ -239,10 +237,11 @@ Partial Public Class Form1
         ' The paddle moves only while the left button is held; see MouseDown and MouseUp.
         If faktor_move = 0 Then
 
-            g1.Dispose()
             Exit Sub
 
         End If
+
+        Dim g1 As System.Drawing.Graphics = radar.CreateGraphics
 
         ' The gauge maps a delta of -225..225 onto 0..130 px and uses the delta from before this
         ' event. For ydelta=100: 100·65/225+65 ≈ 93.9, which rounds to 94, so the bar is centred

@@ -108,7 +108,6 @@ Public Class eg
         Dim item As ListViewItem
         Dim hti As ListViewHitTestInfo
         Dim myStr As String
-        Dim L As Integer
 
 
         hti = ListView2.HitTest(e.Location)
@@ -130,7 +129,6 @@ Public Class eg
         ' the timer.
         On Error GoTo abbruch
         myStr = ListView2.SelectedItems(0).SubItems(0).Text
-        L = Len(myStr)
         ' The rows are filled in part order, so the row's index gives the part, whatever its
         ' label has been edited to.
         welche_eg = ListView2.SelectedItems(0).Index + 1
