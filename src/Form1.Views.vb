@@ -255,8 +255,8 @@ Partial Public Class Form1
         testpunkt.X = gedrehte_ansicht(15)
         testpunkt.Y = gedrehte_ansicht(16)
         testpunkt.Z = gedrehte_ansicht(17)
-        Dim zzz23 As Single
-        zzz23 = gedrehte_ansicht(18)
+        Dim zoom As Single
+        zoom = gedrehte_ansicht(18)
         Dim quater As Quaternion
         quater.W = gedrehte_ansicht(19)
         quater.X = gedrehte_ansicht(20)
@@ -268,7 +268,7 @@ Partial Public Class Form1
         ze_za = gedrehte_ansicht(27)
 
 
-        _Scene.RestoreView(quater, zzz23, testpunkt)
+        _Scene.RestoreView(quater, zoom, testpunkt)
 
         If gedrehte_ansicht(23) = 1 Then
             _Scene.RightHanded = False
@@ -432,11 +432,11 @@ Partial Public Class Form1
         testpunkt.X = gedrehte_ansicht(1)
         testpunkt.Y = gedrehte_ansicht(2)
         testpunkt.Z = gedrehte_ansicht(3)
-        Dim zzz23 As Single
-        zzz23 = gedrehte_ansicht(4)
+        Dim zoom As Single
+        zoom = gedrehte_ansicht(4)
         ' A stored zoom of zero, as in an unset slot array, falls back to 5.
-        If zzz23 = 0 Then
-            zzz23 = 5
+        If zoom = 0 Then
+            zoom = 5
         End If
 
         Dim quater As Quaternion
@@ -458,7 +458,7 @@ Partial Public Class Form1
             _Scene.RightHanded = True
         End If
 
-        _Scene.RestoreView(quater, zzz23, testpunkt)
+        _Scene.RestoreView(quater, zoom, testpunkt)
         Render2()
 
     End Sub
@@ -590,14 +590,12 @@ Partial Public Class Form1
     Sub original_einstellen()
 
         wieder_oringal_koordinaten()
-        Dim zz As Integer
-        zz = anzahl_animationen
-        Dim zzz As Integer
-        For zzz = 1 To zz
+        Dim ii As Integer
+        For ii = 1 To anzahl_animationen
             ' This also clears zzz_drehen(1) to (4), which hold the rotation saved before a dart
             ' turn.
-            zzz_drehen(zzz) = 0
-        Next zzz
+            zzz_drehen(ii) = 0
+        Next ii
         Timer5.Enabled = False
         Render2()
 
@@ -748,20 +746,14 @@ Partial Public Class Form1
 
 
             If e.KeyCode = Keys.Oemplus Or e.KeyCode = Keys.Add Then
-                Dim zzzz As Single
-
-                zzzz = 5
                 ' Coordinates are divided by xmaxver, so a smaller value makes the model look
                 ' larger. Example: 200 becomes 190 here, and minus then gives 199.5, not 200.
-                xmaxver = xmaxver - xmaxver * 0.01 * zzzz
+                xmaxver = xmaxver - xmaxver * 0.01 * 5
                 Render2()
 
             End If
             If e.KeyCode = Keys.OemMinus Then
-                Dim zzzz As Single
-
-                zzzz = 5
-                xmaxver = xmaxver + xmaxver * 0.01 * zzzz
+                xmaxver = xmaxver + xmaxver * 0.01 * 5
                 Render2()
 
             End If
