@@ -1,7 +1,4 @@
 Imports System.IO
-Imports System.Drawing.Printing
-Imports System.Drawing.Imaging
-Imports System.Drawing
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
@@ -12,10 +9,10 @@ Partial Public Class Form1
         Dim ydiff As Integer = 0
         Dim xdiff As Integer = 0
         ' A point outside the panel gets Integer.MaxValue, so it ranks after any real distance.
-        If x1 < 0 Or y1 < 0 = True Then ' maus im panel
+        If x1 < 0 Or y1 < 0 Then ' maus im panel
             Return Integer.MaxValue
         End If
-        If x1 > RenderPanel.Width Or y1 > RenderPanel.Height = True Then
+        If x1 > RenderPanel.Width Or y1 > RenderPanel.Height Then
             Return Integer.MaxValue
         End If
         xdiff = x1 - x2
@@ -48,8 +45,6 @@ Partial Public Class Form1
 
         Dim path1 As String
         Dim datum_inhalt As String
-        Dim Dateigroesse As Long
-        Dim i As Integer
         Dim datei_name As String
 
         path1 = System.AppDomain.CurrentDomain.BaseDirectory
@@ -62,8 +57,6 @@ Partial Public Class Form1
         datum_inhalt = Dir(datei_name)
         If datum_inhalt <> "" Then
             ' datei exist
-            Dim myfile As New FileInfo(datei_name)
-            Dateigroesse = myfile.Length
             Dim objReader As New StreamReader(datei_name)
 
             ' The line order must match color_sichern. The first six values are read without error
@@ -97,9 +90,7 @@ L1:
         ' einladen meansstruktur,meansprinter,meansstl,meansdxf,meansstep,means3ds
         Dim path1 As String
         Dim datum_inhalt As String
-        Dim Dateigroesse As Long
         Dim i As Integer
-        Dim j As Integer
         Dim index As Integer
         ' means_version is fixed at 5, so only the last block sets the limits.
         means_version = 5
@@ -144,8 +135,6 @@ L1:
             meansanimation = path1 + "\Animationen\"
         Else
             ' datei exist
-            Dim myfile As New FileInfo(netzwerk_path)
-            Dateigroesse = myfile.Length
             Dim objReader As New StreamReader(netzwerk_path)
 
             ' The line order must match netzwerk_sichern: six folder paths, one value line, the
@@ -164,7 +153,6 @@ L1:
             means3ds = Trim(means3ds)
             meansanimation = path1 + "\Animationen\"
             On Error GoTo L0
-            Dim wert1 As String
             wert = objReader.ReadLine
             meintrag = objReader.ReadLine
             ' A negative count ends up as 0, so the loops below run no times.
@@ -225,8 +213,6 @@ L0:
         ' Only creating the writer is covered here. If that fails, a message is shown and nothing
         ' is written.
         On Error GoTo L0
-        Dim myfile As New FileInfo(netzwerk_path)
-
         Dim objWriter As New StreamWriter(netzwerk_path)
         GoTo L1
 L0:
@@ -325,8 +311,6 @@ L20:
         ChDrive(Mid(path1, 1, 1))
         ChDir(path1)
         datei_name = "color"
-
-        Dim myfile As New FileInfo(datei_name)
 
         Dim objWriter As New StreamWriter(datei_name)
 
