@@ -6,8 +6,6 @@ Imports DX11Engine
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    'Required by the Windows Form Designer
-
     Sub pfeil_verschieben()
 
         Dim nb((neck)) As Integer
@@ -23,32 +21,32 @@ Partial Public Class Form1
         ngr1 = 0
         ngr2 = 0
 
-        If wert = 1.0 Then
+        If wert = 1 Then
             ngr1 = 1
             ngr2 = 5
         End If
 
-        If wert = 2.0 Then
+        If wert = 2 Then
             ngr1 = 6
             ngr2 = 10
         End If
 
-        If wert = 3.0 Then
+        If wert = 3 Then
             ngr1 = 11
             ngr2 = 15
         End If
 
-        If wert = 4.0 Then
+        If wert = 4 Then
             ngr1 = 16
             ngr2 = 20
         End If
 
-        If wert = 5.0 Then
+        If wert = 5 Then
             ngr1 = 21
             ngr2 = 25
         End If
 
-        If wert = 6.0 Then
+        If wert = 6 Then
             ngr1 = 26
             ngr2 = 30
         End If
@@ -63,7 +61,7 @@ Partial Public Class Form1
         ' to hold them.
         For i As Integer = 1 To nel
             If le(i) >= ngr1 And le(i) <= ngr2 Then
-                For j As Integer = 1 To 3 Step 1
+                For j As Integer = 1 To 3
                     nber = nber + 1
                     PLFP = kfl(i, j)
                     nb(nber) = PLFP
@@ -230,7 +228,7 @@ Partial Public Class Form1
 
     Private Sub RenderPanel_MouseMove(sender As Object, e As MouseEventArgs) Handles RenderPanel.MouseMove
 
-        Dim ngroverver As Integer = 201741
+        Dim ngr1 As Integer = 201741
         Dim ngr2 As Integer = 201994
 
 
@@ -253,15 +251,15 @@ Partial Public Class Form1
         ' the delta by 5.
         If leertaste_gedrueckt = 0 Then
 
-            If ydelta_alt > e.Y = True Then
+            If ydelta_alt > e.Y Then
                 ydelta = ydelta + 5
             End If
-            If ydelta_alt < e.Y = True Then
+            If ydelta_alt < e.Y Then
                 ydelta = ydelta - 5
             End If
 
             ' The offset is applied to din8_sicher, so it is absolute rather than cumulative.
-            For i As Integer = ngroverver To ngr2
+            For i As Integer = ngr1 To ngr2
                 din8(i, 1) = din8_sicher(i, 1) + ydelta
             Next
 
@@ -271,14 +269,14 @@ Partial Public Class Form1
 
         Else
 
-            If xdelta_alt > e.Y = True Then
+            If xdelta_alt > e.Y Then
                 xdelta = xdelta + 5
             End If
-            If xdelta_alt < e.Y = True Then
+            If xdelta_alt < e.Y Then
                 xdelta = xdelta - 5
             End If
 
-            For i As Integer = ngroverver To ngr2
+            For i As Integer = ngr1 To ngr2
                 din8(i, 3) = din8_sicher(i, 3) + xdelta
             Next
 
@@ -298,12 +296,8 @@ Partial Public Class Form1
         radar.Label1.Text = "X-Move= " + Str(ydelta)
         radar.Label5.Text = "Z-Move= " + Str(xdelta)
 
-        Dim ret As Boolean = False
-        Do
-            Application.DoEvents()
-            Threading.Thread.Sleep(2)
-            ret = True
-        Loop While ret = False
+        Application.DoEvents()
+        Threading.Thread.Sleep(2)
 
         Render2()
 
@@ -330,12 +324,6 @@ Partial Public Class Form1
         Dim p1_ngr_y As Integer = 3
         Dim p1_ngr_z As Integer = 2
 
-        Dim ngr As Integer = 0
-
-        If iklick = 1 And faktor_p1 = 0 Then
-
-        End If
-
         ' faktor_p1 drives the throw: 0 sets up a new throw, 1 is the ball flying toward the
         ' paddle, 2 is the ball returning after a hit, 3 a missed last throw.
         If faktor_p1 = 0 Then
@@ -348,7 +336,6 @@ Partial Public Class Form1
                 p1(1, p1_ngr_y) = 0
                 p1(1, p1_ngr_z) = 42
 
-                ngr = 0
                 ' These random x and y values replace the ones spielstand_einrichten set; only
                 ' z=481 is kept. Next's upper bound is exclusive, so x lies in -140..139, y in
                 ' -139..140, and the button number in 1..19.
@@ -358,7 +345,6 @@ Partial Public Class Form1
                 p2(1, p1_ngr_y) = 0
                 p2(1, p1_ngr_x) = zufallszahl
 
-                ngr = zufallszahl
                 zufallszahl = random1.Next((-140), 140)
                 p2(1, p1_ngr_z) = ngr_PLFP
                 p2(1, p1_ngr_y) = zufallszahl * -1
@@ -490,18 +476,13 @@ Partial Public Class Form1
                         If spiel_stand1 = 0 And spiel_stand2 = 0 And
                             spiel_stand3 = 0 And spiel_stand4 = 0 Then
 
-                            Dim mymessage As MsgBoxResult
-                            mymessage = MsgBox("Game Over - No Points!", MsgBoxStyle.OkOnly)
+                            MsgBox("Game Over - No Points!", MsgBoxStyle.OkOnly)
                             radar.Close()
 
                         Else
 
-                            Dim ret As Boolean = False
-                            Do
-                                Application.DoEvents()
-                                Threading.Thread.Sleep(5)
-                                ret = True
-                            Loop While ret = False
+                            Application.DoEvents()
+                            Threading.Thread.Sleep(5)
 
                             My.Computer.Audio.Play("winner.wav")
 
@@ -526,8 +507,7 @@ Partial Public Class Form1
                                 merken_player = 4
                             End If
 
-                            Dim mymessage As MsgBoxResult
-                            mymessage = MsgBox("GRATULATION - The WINNER is PLAYER " + Str(merken_player) + " with SCORE " + Str(merken_wert), MsgBoxStyle.OkOnly)
+                            MsgBox("GRATULATION - The WINNER is PLAYER " + Str(merken_player) + " with SCORE " + Str(merken_wert), MsgBoxStyle.OkOnly)
 
                             radar.Close()
 
@@ -676,12 +656,8 @@ Partial Public Class Form1
         ' winkeldreheny.
         xyzdr(1, 2, ydr, xzent, yzent)
 
-        Dim ret As Boolean = False
-        Do
-            Application.DoEvents()
-            Threading.Thread.Sleep(2)
-            ret = True
-        Loop While ret = False
+        Application.DoEvents()
+        Threading.Thread.Sleep(2)
 
         Render2()
 
@@ -753,12 +729,8 @@ Partial Public Class Form1
         ' winkeldrehenx.
         xyzdr(2, 3, xdr, yzent, zzent)
 
-        Dim ret As Boolean = False
-        Do
-            Application.DoEvents()
-            Threading.Thread.Sleep(2)
-            ret = True
-        Loop While ret = False
+        Application.DoEvents()
+        Threading.Thread.Sleep(2)
 
         Render2()
 

@@ -152,14 +152,9 @@ Partial Public Class Form1
                     hauptansicht_wiederherstellen()
 
                 End If
-                ' The loop body runs exactly once: it handles pending messages and waits 10 ms
-                ' before the redraw.
-                Dim zzz As Boolean = False
-                Do
-                    Application.DoEvents()
-                    Threading.Thread.Sleep(10)
-                    zzz = True
-                Loop Until zzz
+                ' Handles pending messages and waits 10 ms before the redraw.
+                Application.DoEvents()
+                Threading.Thread.Sleep(10)
                 Render2()
 
 
@@ -527,7 +522,7 @@ Partial Public Class Form1
 
         ' The device is disposed before the process ends, because End stops the program straight
         ' away without further cleanup.
-        CType(_DX11Device, IDisposable).Dispose()
+        _DX11Device.Dispose()
 
         Application.Exit()
         End
@@ -843,10 +838,8 @@ Partial Public Class Form1
     Public Sub dart_animation_einladen()
         Dim ii, iii As Integer
         Dim text As String
-        Dim meansdat As System.IO.FileInfo
         animation_erststart = 1
         meansfile = "dart_drehen_30Grad.ani"
-        meansdat = New System.IO.FileInfo(meansfile)
         Dim reader As New System.IO.StreamReader(meansfile)
         text = reader.ReadLine
         datei_name = text
