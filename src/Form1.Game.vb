@@ -307,7 +307,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Timer5_Tick_1(sender As Object, e As EventArgs) Handles Timer5.Tick
+    Private Sub Timer5_Tick(sender As Object, e As EventArgs) Handles Timer5.Tick
 
         ' The interval is re-read every tick, so a new speed_trackbar value applies from the next
         ' tick.
@@ -573,25 +573,25 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' The previous lines are redrawn in black from zzz_drehen(5..12) to erase them. The new yellow
+    ''' The previous lines are redrawn in black from drehen_merken(5..12) to erase them. The new yellow
     ''' lines are then stored there for the next call.
     ''' </summary>
     Sub linie_von_p1_nach_p2_in_radar_zeichnen()
         'p1 nach P2
 
-        Dim x1 As Single = zzz_drehen(5)
-        Dim x2 As Single = zzz_drehen(6)
-        Dim y1 As Single = zzz_drehen(7)
-        Dim y2 As Single = zzz_drehen(8)
+        Dim x1 As Single = drehen_merken(5)
+        Dim x2 As Single = drehen_merken(6)
+        Dim y1 As Single = drehen_merken(7)
+        Dim y2 As Single = drehen_merken(8)
 
         Dim g1 As System.Drawing.Graphics = radar.CreateGraphics
 
         g1.DrawLine(System.Drawing.Pens.Black, x1, y1, x2, y2)
 
-        x1 = zzz_drehen(9)
-        x2 = zzz_drehen(10)
-        y1 = zzz_drehen(11)
-        y2 = zzz_drehen(12)
+        x1 = drehen_merken(9)
+        x2 = drehen_merken(10)
+        y1 = drehen_merken(11)
+        y2 = drehen_merken(12)
 
         g1.DrawLine(System.Drawing.Pens.Black, x1, y1, x2, y2)
 
@@ -607,10 +607,10 @@ Partial Public Class Form1
 
         g1.DrawLine(System.Drawing.Pens.Yellow, x1, y1, x2, y2)
 
-        zzz_drehen(5) = x1
-        zzz_drehen(6) = x2
-        zzz_drehen(7) = y1
-        zzz_drehen(8) = y2
+        drehen_merken(5) = x1
+        drehen_merken(6) = x2
+        drehen_merken(7) = y1
+        drehen_merken(8) = y2
 
         ' The second gauge sits 190 px to the right.
         Dim wert As Integer = 190
@@ -622,10 +622,10 @@ Partial Public Class Form1
 
         g1.DrawLine(System.Drawing.Pens.Yellow, x1, y1, x2, y2)
 
-        zzz_drehen(9) = x1
-        zzz_drehen(10) = x2
-        zzz_drehen(11) = y1
-        zzz_drehen(12) = y2
+        drehen_merken(9) = x1
+        drehen_merken(10) = x2
+        drehen_merken(11) = y1
+        drehen_merken(12) = y2
         g1.Dispose()
 
     End Sub

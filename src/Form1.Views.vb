@@ -584,12 +584,12 @@ Partial Public Class Form1
     End Sub
     Sub original_einstellen()
 
-        wieder_oringal_koordinaten()
+        wieder_original_koordinaten()
         Dim ii As Integer
         For ii = 1 To anzahl_animationen
-            ' This also clears zzz_drehen(1) to (4), which hold the rotation saved before a dart
+            ' This also clears drehen_merken(1) to (4), which hold the rotation saved before a dart
             ' turn.
-            zzz_drehen(ii) = 0
+            drehen_merken(ii) = 0
         Next ii
         Timer5.Enabled = False
         Render2()
@@ -795,12 +795,12 @@ Partial Public Class Form1
 
     End Sub
     Public Sub dart_um_30_grad_zurueckdrehen2()
-        ' Keeps the current main rotation in zzz_drehen(1) to (4) so the reverse turn can bring it
+        ' Keeps the current main rotation in drehen_merken(1) to (4) so the reverse turn can bring it
         ' back.
-        zzz_drehen(1) = gedrehte_ansicht(5)
-        zzz_drehen(2) = gedrehte_ansicht(6)
-        zzz_drehen(3) = gedrehte_ansicht(7)
-        zzz_drehen(4) = gedrehte_ansicht(8)
+        drehen_merken(1) = gedrehte_ansicht(5)
+        drehen_merken(2) = gedrehte_ansicht(6)
+        drehen_merken(3) = gedrehte_ansicht(7)
+        drehen_merken(4) = gedrehte_ansicht(8)
 
         gedrehte_ansicht(5) = -0.332
         gedrehte_ansicht(6) = 0.60924
@@ -810,10 +810,10 @@ Partial Public Class Form1
         hauptansicht_wiederherstellen()
     End Sub
     Public Sub dart_um_30_grad_drehen()
-        zzz_drehen(1) = gedrehte_ansicht(5)
-        zzz_drehen(2) = gedrehte_ansicht(6)
-        zzz_drehen(3) = gedrehte_ansicht(7)
-        zzz_drehen(4) = gedrehte_ansicht(8)
+        drehen_merken(1) = gedrehte_ansicht(5)
+        drehen_merken(2) = gedrehte_ansicht(6)
+        drehen_merken(3) = gedrehte_ansicht(7)
+        drehen_merken(4) = gedrehte_ansicht(8)
         gedrehte_ansicht(5) = -0.5640696
         gedrehte_ansicht(6) = 0.4316753
         gedrehte_ansicht(7) = 0.3010058
@@ -823,15 +823,15 @@ Partial Public Class Form1
     End Sub
     Public Sub dart_um_30_grad_zurueckdrehen()
 
-        gedrehte_ansicht(5) = zzz_drehen(1)
-        gedrehte_ansicht(6) = zzz_drehen(2)
-        gedrehte_ansicht(7) = zzz_drehen(3)
-        gedrehte_ansicht(8) = zzz_drehen(4)
+        gedrehte_ansicht(5) = drehen_merken(1)
+        gedrehte_ansicht(6) = drehen_merken(2)
+        gedrehte_ansicht(7) = drehen_merken(3)
+        gedrehte_ansicht(8) = drehen_merken(4)
 
         hauptansicht_wiederherstellen()
     End Sub
     Private Sub Button1_Click_2(sender As Object, e As EventArgs)
-        wieder_oringal_koordinaten()
+        wieder_original_koordinaten()
 
         Render2()
     End Sub

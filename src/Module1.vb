@@ -52,12 +52,12 @@ Module Module1
     Public meineintrag(5) As String
     Public step2stl_umwandeln As Integer
 
-    ' Animations: 15 fields each (see animation_controller); zzz_drehen(ii) the angle that animation
+    ' Animations: 15 fields each (see animation_controller); drehen_merken(ii) the angle that animation
     ' ii has turned so far (1-4 also keep the view before a dart turn, 5-12 the radar lines).
     Public animations_felder(15, animationen_zulaessig) As String
     Public anzahl_animationen, animation_erststart As Integer
     Public aktive_animation As Integer = 1
-    Public zzz_drehen(12 + animationen_zulaessig) As Single
+    Public drehen_merken(12 + animationen_zulaessig) As Single
 
     ' The game.
     Public iklick As Integer
@@ -111,7 +111,7 @@ Module Module1
         Array.Copy(din8, din8_sicher, din8.Length)
     End Sub
 
-    Public Sub wieder_oringal_koordinaten()
+    Public Sub wieder_original_koordinaten()
         Array.Copy(din8_sicher, din8, din8.Length)
     End Sub
 

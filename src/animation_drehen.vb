@@ -29,15 +29,15 @@ Public Class animation_drehen
                 Next
             End If
         Next
-        zzz_drehen(ii) = 0
+        drehen_merken(ii) = 0
         gedreht = 0
         Timer1.Enabled = True
     End Sub
 
-    ''' <summary>One step. Quit (original_einstellen) clears zzz_drehen, which stops the turning.</summary>
+    ''' <summary>One step. Quit (original_einstellen) clears drehen_merken, which stops the turning.</summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Dim ii = aktive_animation
-        If zzz_drehen(ii) <> gedreht Then
+        If drehen_merken(ii) <> gedreht Then
             Timer1.Enabled = False
             Exit Sub
         End If
@@ -49,7 +49,7 @@ Public Class animation_drehen
         Dim schritt As Single = winkel / Math.Max(1, Val(animations_felder(6, ii)))
         Form1.xyzdr(k1, k2, schritt * Math.PI / 180, din8(drehpunkt, k1), din8(drehpunkt, k2), ii)
         gedreht = gedreht + schritt
-        zzz_drehen(ii) = gedreht
+        drehen_merken(ii) = gedreht
         If Math.Abs(gedreht) >= Math.Abs(winkel) - 0.0001 Then Timer1.Enabled = False
         Form1.Render2()
     End Sub

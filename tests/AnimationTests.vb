@@ -75,12 +75,12 @@ Public Class AnimationTests
                    While Forms.animation_drehen.Timer1.Enabled And Date.Now < ende
                        Pump(20)
                    End While
-                   Assert.Equal(90.0F, zzz_drehen(2))
+                   Assert.Equal(90.0F, drehen_merken(2))
                    Assert.Equal({-20.0F, 5.0F, 20.0F}, {din8(4, 1), din8(4, 2), din8(4, 3)}.Select(Function(v) CSng(Math.Round(v, 3))))
                    Assert.Equal({-10.0F, 0F, -10.0F}, {din8(1, 1), din8(1, 2), din8(1, 3)})
                    F.RibbonLabel75.PerformClick()
                    Assert.Equal({-10.0F, 5.0F, -10.0F}, {din8(4, 1), din8(4, 2), din8(4, 3)})
-                   Assert.Equal(0F, zzz_drehen(2))
+                   Assert.Equal(0F, drehen_merken(2))
                End Sub)
     End Sub
 
