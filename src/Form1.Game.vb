@@ -1,6 +1,4 @@
 Imports SlimDX
-Imports SlimDX.Direct3D11
-Imports SlimDX.DirectInput
 Imports DX11Engine
 
 Partial Public Class Form1

@@ -1,5 +1,4 @@
 Imports SlimDX
-Imports SlimDX.Direct3D11
 Imports DX11Engine
 Imports DX11Engine.MouseProvider
 

@@ -1,6 +1,3 @@
-Imports PingPongDart.Module1
-Imports SlimDX.Direct3D11
-
 Public Class WindowLayout
     Public Declare Function SetWindowPos Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal hWndInsertAfter As IntPtr, ByVal X As Integer, ByVal Y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal uFlags As Integer) As Boolean
 

@@ -1,6 +1,3 @@
-Imports PingPongDart.Module1
-Imports SlimDX.Direct3D11
-
 Public Class zoomen
     Private Sub zoomen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
