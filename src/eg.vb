@@ -1,10 +1,6 @@
 Public Class eg
-    Dim text_node As String
-    Dim px, py, j, nfarb As Integer
-    Dim welche_zeile_alt As Integer = 1
-    Dim welche_zeile As Integer = 1
+    Dim j, nfarb As Integer
     Dim welche_eg As Integer = 1
-    Dim maus_in_listbox As Integer = 0
     Dim timer_auswerten As Integer = 0
 
 
@@ -139,12 +135,9 @@ Public Class eg
                 in5(ngr, 7) = c.Color.R
                 in5(ngr, 8) = c.Color.G
                 in5(ngr, 9) = c.Color.B
-                Dim r As Integer = c.Color.R
-                Dim g As Integer = c.Color.G
-                Dim b As Integer = c.Color.B
                 ' Column 6 holds the packed Win32 value the list reads back, for example RGB(255,
                 ' 0, 0) = 255, which FromWin32 shows as red.
-                in5(ngr, 6) = RGB(r, g, b)
+                in5(ngr, 6) = RGB(c.Color.R, c.Color.G, c.Color.B)
                 ListView2.Items(ngr - 1).SubItems(1).BackColor = c.Color
             End If
         End If
